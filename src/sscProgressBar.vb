@@ -1,0 +1,55 @@
+Imports System.Drawing.Drawing2D
+Imports System.Drawing
+
+Public Class sscProgressBar
+    Inherits ProgressBar
+
+    Public Sub New()
+        ' Without UserPaint the native control draws itself and this Paint handler never runs.
+        Me.SetStyle(ControlStyles.UserPaint, True)
+        Me.SetStyle(ControlStyles.DoubleBuffer, True)
+        Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+    End Sub
+
+    Private Sub Grafik(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        e.Graphics.SmoothingMode = SmoothingMode.HighQuality
+
+        Dim Höhe As Integer = Me.ClientRectangle.Height
+        Dim Breite As Integer = Me.ClientRectangle.Width
+        ' This holds the height, so the bar and highlight gradients run vertically across it.
+        Dim BreiteAbzügl As Integer = Me.ClientRectangle.Height
+        Dim Differenz As Integer = Me.Maximum - Me.Minimum
+        ' Uses floating division, then rounds: width 200, range 0..100 and value 40 give 200 / 100
+        ' * 40 = 80 pixels.
+        Dim ValueInPixel As Integer = Breite / Differenz * Me.Value
+
+        Dim Bar As LinearGradientBrush
+        Dim Highlight As LinearGradientBrush
+        Dim Background As LinearGradientBrush
+
+        Dim Darker As Color = Color.DimGray
+        Dim Dark As Color = Color.DarkGray
+
+        Dim Light As Color = Color.Lime
+        Dim Lighter As Color = Color.Green
+
+        Dim HighlightLight As Color = Color.FromArgb(100, 255, 255, 255)
+        Dim HighlightDarker As Color = Color.FromArgb(40, 255, 255, 255)
+
+        Background = New LinearGradientBrush(New Point(0, 0), New Point(0, Höhe), Darker, Dark)
+        Bar = New LinearGradientBrush(New Point(0, 0), New Point(0, BreiteAbzügl), Light, Lighter)
+        Highlight = New LinearGradientBrush(New Point(0, 0), New Point(0, BreiteAbzügl), HighlightLight, HighlightDarker)
+
+        e.Graphics.FillRectangle(Background, 0, 0, Breite, Höhe)
+        e.Graphics.FillRectangle(Bar, 0, 0, ValueInPixel, BreiteAbzügl)
+        ' The highlight covers the top third, so a height of 30 gives 10 pixels.
+        e.Graphics.FillRectangle(Highlight, 0, 0, ValueInPixel, BreiteAbzügl \ 3)
+
+        ' A value of 40 with a maximum of 100 shows "40%".
+        Dim TextValue As String = CInt(Me.Value / Me.Maximum * 100).ToString & "%"
+        Dim TextValueSize As Drawing.SizeF = e.Graphics.MeasureString(TextValue, New Font(Font.FontFamily.GenericSerif.Name, 11.75))
+
+        e.Graphics.DrawString(TextValue, New Font(Font.FontFamily.GenericSerif.Name, 11.75), Brushes.Black, New PointF(Me.Width / 2 - TextValueSize.Width / 2, Me.Height / 2 - TextValueSize.Height / 2))
+    End Sub
+
+End Class
