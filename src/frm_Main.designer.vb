@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frm_Main
     Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
 
     'HINWEIS: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -886,4 +902,88 @@ Partial Class frm_Main
 
     End Sub
 
+    Friend WithEvents gb_Scripts As System.Windows.Forms.GroupBox
+    Friend WithEvents chb_MinimizeAtScriptstart As System.Windows.Forms.CheckBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents chb_ShutdownOnFinish As System.Windows.Forms.CheckBox
+    Friend WithEvents chb_MailOnFinish As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_OnFinish As System.Windows.Forms.Label
+    Friend WithEvents lbl_Loop As System.Windows.Forms.Label
+    Friend WithEvents btn_AddScript As System.Windows.Forms.Button
+    Friend WithEvents cbb_Scripts As System.Windows.Forms.ComboBox
+    Friend WithEvents cms_cbbScripts As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmi_ScriptAusführen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_ScriptUmbenennen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_ScriptLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_RunScript As System.Windows.Forms.Button
+    Friend WithEvents btn_StopScript As System.Windows.Forms.Button
+    Friend WithEvents rbtn_Loop As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn_LoopXTimes As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtn_DontLoop As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ts_Menu As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Remote As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_YouTube2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Spenden As System.Windows.Forms.ToolStripButton
+    Friend WithEvents gb_Steps As System.Windows.Forms.GroupBox
+    Friend WithEvents prgrb_Steps As Simple_Script_Creator.sscProgressBar
+    Friend WithEvents dgv_Steps As System.Windows.Forms.DataGridView
+    Friend WithEvents cDescription As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cParamete As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cStatus As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents cms_dgvSteps As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmi_Step_Preview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Step_Bearbeiten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Step_Löschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_RecordNewScript As System.Windows.Forms.Button
+    Friend WithEvents btn_MoveStepDown As System.Windows.Forms.Button
+    Friend WithEvents btn_MoveStepUp As System.Windows.Forms.Button
+    Friend WithEvents btn_SaveScript As System.Windows.Forms.Button
+    Friend WithEvents gb_EditStep As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_SaveStep As System.Windows.Forms.Button
+    Friend WithEvents tc_StepEditing As System.Windows.Forms.TabControl
+    Friend WithEvents tp_click As System.Windows.Forms.TabPage
+    Friend WithEvents tlp_click As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents nud_ClickDelay As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_sleepclick As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btn_ShowCoordinate As System.Windows.Forms.Button
+    Friend WithEvents nud_Clicks As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btn_SelectCoordinates As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lbl_x As System.Windows.Forms.Label
+    Friend WithEvents nud_Coordinate_X As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_y As System.Windows.Forms.Label
+    Friend WithEvents nud_Coordinate_Y As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_Coords As System.Windows.Forms.Label
+    Friend WithEvents lbl_Clicks As System.Windows.Forms.Label
+    Friend WithEvents lbl_Delay As System.Windows.Forms.Label
+    Friend WithEvents tp_sleep As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_sleepms As System.Windows.Forms.Label
+    Friend WithEvents nud_Sleeptime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_Sleeptime As System.Windows.Forms.Label
+    Friend WithEvents tp_waitwindowactive As System.Windows.Forms.TabPage
+    Friend WithEvents tb_WWAWindow As System.Windows.Forms.TextBox
+    Friend WithEvents btn_SelectWindowToWaitFor As System.Windows.Forms.Button
+    Friend WithEvents lbl_WWA As System.Windows.Forms.Label
+    Friend WithEvents tp_send As System.Windows.Forms.TabPage
+    Friend WithEvents tb_KeysToSend As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_KeysToSend As System.Windows.Forms.Label
+    Friend WithEvents tp_run As System.Windows.Forms.TabPage
+    Friend WithEvents chb_SetForeground As System.Windows.Forms.CheckBox
+    Friend WithEvents tb_AppPath As System.Windows.Forms.TextBox
+    Friend WithEvents btn_SelectAppPath As System.Windows.Forms.Button
+    Friend WithEvents lbl_ApplicationPath As System.Windows.Forms.Label
+    Friend WithEvents tp_note As System.Windows.Forms.TabPage
+    Friend WithEvents tb_Note As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Note As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents btn_AddStep As System.Windows.Forms.Button
+    Friend WithEvents btn_DeleteStep As System.Windows.Forms.Button
+    Friend WithEvents tt As System.Windows.Forms.ToolTip
+    Friend WithEvents pb_Ad As System.Windows.Forms.PictureBox
+    Friend WithEvents ofd As System.Windows.Forms.OpenFileDialog
 End Class

@@ -338,6 +338,19 @@ Namespace My
                 Me("WarnOnUnauthRemoteAttempt") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8088/remote.php")>  _
+        Public Property RemoteURL() As String
+            Get
+                Return CType(Me("RemoteURL"),String)
+            End Get
+            Set
+                Me("RemoteURL") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
