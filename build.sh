@@ -5,7 +5,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 root=$PWD
 xvfb=""
-packages="mono-complete xvfb xauth gcc libx11-dev libxtst-dev php-cli python3-aiosmtpd xdotool"
+packages="mono-complete xvfb xauth gcc libx11-dev libxtst-dev php-cli python3-aiosmtpd xdotool x11-utils"
 
 install() {
     local missing=""

@@ -398,6 +398,7 @@ Public Class frm_Main
                     Exit For
                 End Try
                 If Stopp.WaitOne(0) Then
+                    Invoke(Sub() s.Status = My.Resources.status_waiting)
                     fertig = False
                     Exit For
                 End If

@@ -1,15 +1,5 @@
 Public Class ScriptTests
 
-    Private Shared Sub Script_Neu(f As frm_Main, name As String)
-        Mit_Dialogen(Sub() f.btn_AddScript.PerformClick(), Antwort(DialogResult.OK, name))
-    End Sub
-
-    Private Shared Sub Schritt_Hinzufügen(f As frm_Main, tab As TabPage, Optional setzen As Action = Nothing)
-        f.tc_StepEditing.SelectedTab = tab
-        If setzen IsNot Nothing Then setzen()
-        f.btn_AddStep.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub ScriptWithEveryKindSurvivesSaveAndReload()
         UI.Ausführen(Sub()

@@ -34,10 +34,17 @@ Public Module UI
         If fehler IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(fehler).Throw()
     End Sub
 
-    ''' <summary>The program's main window, shown as at its start.</summary>
+    ''' <summary>The program's main window, shown, with its run options as at its start.</summary>
     Public Function Haupt() As frm_Main
         Dim f As frm_Main = Simple_Script_Creator.My.MyProject.Forms.frm_Main
         If Not f.Visible Then f.Show()
+        f.btn_StopScript.PerformClick()
+        Dim ende As Date = Date.Now.AddMilliseconds(300)
+        Warten(Function() Date.Now > ende)
+        f.rbtn_DontLoop.Checked = True
+        For Each option_ As CheckBox In {f.chb_MinimizeAtScriptstart, f.chb_MailOnFinish, f.chb_ShutdownOnFinish, f.chb_SetForeground}
+            option_.Checked = False
+        Next
         Application.DoEvents()
         Return f
     End Function
@@ -50,6 +57,22 @@ Public Module UI
             Threading.Thread.Sleep(10)
         Loop
     End Sub
+
+    ''' <summary>A new script, named as the InputBox is answered.</summary>
+    Public Sub Script_Neu(f As frm_Main, name As String)
+        Mit_Dialogen(Sub() f.btn_AddScript.PerformClick(), Antwort(DialogResult.OK, name))
+    End Sub
+
+    Public Sub Schritt_Hinzufügen(f As frm_Main, tab As TabPage, Optional setzen As Action = Nothing)
+        f.tc_StepEditing.SelectedTab = tab
+        If setzen IsNot Nothing Then setzen()
+        f.btn_AddStep.PerformClick()
+    End Sub
+
+    ''' <summary>The colour of a step's status image.</summary>
+    Public Function Statusfarbe(s As frm_Main.Schritt) As Integer
+        Return CType(s.Status, Bitmap).GetPixel(0, 0).ToArgb
+    End Function
 
     ''' <summary>The texts of the dialogs answered so far, newest last.</summary>
     Public ReadOnly Gesehen As New List(Of String)
