@@ -433,7 +433,7 @@ Public Class frm_Main
             btn_RecordNewScript.Tag = "True"
             btn_RecordNewScript.BackgroundImage = My.Resources.stop_record
             Aufnahme_Letzter = Date.Now
-            Aufnahme_Gedrückt = True
+            Aufnahme_Gedrückt = False
             tmr_Aufnahme.Start()
         Else
             tmr_Aufnahme.Stop()
