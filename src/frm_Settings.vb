@@ -103,8 +103,12 @@ Public Class frm_Settings
         ' Change language and restart program
         If Not cbb_Language.SelectedItem.ToString.ToLower.Substring(0, 2) = My.Settings.SpracheISO AndAlso LanguageClicked = True Then
             My.Settings.SpracheISO = cbb_Language.SelectedItem.ToString.ToLower.Substring(0, 2)
-            ' The new code is stored before the restart so the restarted program picks it up.
+            ' The new code is saved before the restart so the restarted program picks it up; the
+            ' save at exit would come after the new process has read the settings.
+            My.Settings.Save()
             Application.Restart()
+            ' Under Mono the restart's exit ends only this dialog's message loop, so the old process ends here.
+            End
         End If
     End Sub
 #End Region

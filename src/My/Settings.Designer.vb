@@ -42,7 +42,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("1.0.0")>  _
         Public Property Version() As String
             Get
@@ -55,7 +54,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Azure")>  _
         Public Property Hauptfarbe() As Global.System.Drawing.Color
             Get
@@ -68,7 +66,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("CornflowerBlue")>  _
         Public Property Unterfarbe() As Global.System.Drawing.Color
             Get
@@ -81,7 +78,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("255, 211, 0")>  _
         Public Property Textfarbe() As Global.System.Drawing.Color
             Get
@@ -94,7 +90,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property SelectedSkinIndex() As String
             Get
@@ -107,7 +102,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("en")>  _
         Public Property SpracheISO() As String
             Get
@@ -120,7 +114,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property MailID() As String
             Get
@@ -133,7 +126,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property MailPW() As String
             Get
@@ -146,7 +138,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property MailSubject() As String
             Get
@@ -159,7 +150,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property MailBody() As String
             Get
@@ -172,7 +162,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property MailSMTP() As String
             Get
@@ -185,7 +174,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property MailPort() As Integer
             Get
@@ -198,7 +186,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property MailSSL() As Boolean
             Get
@@ -211,7 +198,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property StartKey() As Global.System.Windows.Forms.Keys
             Get
@@ -224,7 +210,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property StartKeyModifier() As Integer
             Get
@@ -237,7 +222,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property StopKey() As Global.System.Windows.Forms.Keys
             Get
@@ -250,7 +234,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property StopKeyModifier() As Integer
             Get
@@ -263,7 +246,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("70, 113, 213")>  _
         Public Property cusHauptfarbe() As Global.System.Drawing.Color
             Get
@@ -276,7 +258,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("70, 113, 213")>  _
         Public Property cusUnterfarbe() As Global.System.Drawing.Color
             Get
@@ -289,7 +270,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("70, 113, 213")>  _
         Public Property cusTextfarbe() As Global.System.Drawing.Color
             Get
@@ -302,7 +282,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property UseRemotePw() As Boolean
             Get
@@ -315,7 +294,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("12345")>  _
         Public Property RemotePw() As String
             Get
@@ -328,7 +306,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property WarnOnUnauthRemoteAttempt() As Boolean
             Get
@@ -341,7 +318,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8088/remote.php")>  _
         Public Property RemoteURL() As String
             Get
