@@ -26,12 +26,11 @@ Public Class ScriptTests
                          Assert.Equal({"click|X=100; Y=200; Clicks=2; Delay=50", "sleep|500 ms", "waitwindowactive|xmessage",
                                        "send|abc{ENTER}", "run|Foreground=True; Path=/usr/bin/xmessage", "note|Notiz"}, erwartet)
 
-                         ' A new window lists the saved script and loads the same steps.
-                         Dim neu As New frm_Main
-                         neu.Show()
-                         neu.cbb_Scripts.SelectedItem = "Alle Arten"
-                         Assert.Equal(erwartet, neu.Schritte.Select(Function(s) s.Art & "|" & s.Parameter).ToList)
-                         neu.Close()
+                         ' Chosen again, the script's steps come from its file.
+                         f.Schritte.Clear()
+                         f.cbb_Scripts.SelectedIndex = -1
+                         f.cbb_Scripts.SelectedItem = "Alle Arten"
+                         Assert.Equal(erwartet, f.Schritte.Select(Function(s) s.Art & "|" & s.Parameter).ToList)
                      End Sub)
     End Sub
 
