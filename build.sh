@@ -34,8 +34,8 @@ test)
     dotnet build tests -nologo -v q
     display
     tmp=$(mktemp -d)
-    export XDG_DATA_HOME="$tmp/data" XDG_CONFIG_HOME="$tmp/config" STUB_LOG="$tmp/stub.log"
-    /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 >"$tmp/smtp.log" 2>&1 &
+    export XDG_DATA_HOME="$tmp/data" XDG_CONFIG_HOME="$tmp/config" STUB_LOG="$tmp/stub.log" SMTP_LOG="$tmp/smtp.log"
+    /usr/bin/python3 -u -m aiosmtpd -n -l 127.0.0.1:2525 >"$SMTP_LOG" 2>&1 &
     smtp=$!
     php -S 127.0.0.1:8088 -t stubs >/dev/null 2>&1 &
     web=$!

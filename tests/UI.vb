@@ -116,6 +116,6 @@ Public Module UI
     Private Function Dialogtext(f As Form) As String
         Dim feld = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim text As String = If(feld Is Nothing, "", feld.GetValue(f))
-        Return text & " " & String.Join(" ", Alle(f).Select(Function(c) c.Text))
+        Return f.Text & " " & text & " " & String.Join(" ", Alle(f).Select(Function(c) c.Text))
     End Function
 End Module
