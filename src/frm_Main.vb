@@ -553,16 +553,28 @@ Public Class frm_Main
 #End Region
 
 #Region "Links"
+    ''' <summary>
+    ''' Mono's shell start of an address fails even with xdg-open at hand, so xdg-open is then
+    ''' asked directly.
+    ''' </summary>
+    Private Sub Adresse_Öffnen(adresse As String)
+        Try
+            Process.Start(adresse)
+        Catch ex As Win32Exception
+            Process.Start("xdg-open", adresse)
+        End Try
+    End Sub
+
     Private Sub btn_YouTube2_Click(sender As Object, e As EventArgs) Handles btn_YouTube2.Click
-        Process.Start(My.Resources.UrlTutorial)
+        Adresse_Öffnen(My.Resources.UrlTutorial)
     End Sub
 
     Private Sub btn_Spenden_Click(sender As Object, e As EventArgs) Handles btn_Spenden.Click
-        Process.Start(My.Resources.UrlDonate)
+        Adresse_Öffnen(My.Resources.UrlDonate)
     End Sub
 
     Private Sub pb_Ad_Click(sender As Object, e As EventArgs) Handles pb_Ad.Click
-        Process.Start(My.Resources.UrlAd)
+        Adresse_Öffnen(My.Resources.UrlAd)
     End Sub
 #End Region
 
