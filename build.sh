@@ -5,7 +5,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 root=$PWD
 xvfb=""
-packages="mono-complete xvfb xauth gcc libx11-dev libxtst-dev php-cli python3-aiosmtpd xdotool x11-utils"
+packages="mono-complete xvfb xauth gcc libx11-dev libxtst-dev libxres-dev php-cli python3-aiosmtpd xdotool x11-utils"
 
 install() {
     local missing=""
@@ -43,7 +43,9 @@ test)
     sleep 1
     runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
     status=0
-    mono "$runner" tests/bin/Debug/net48/SimpleScriptCreator.Tests.dll -parallel none -noappdomain | tee "$tmp/out" || status=$?
+    # Into a file, not a pipe: a program a test starts keeps a pipe open after the runner ends.
+    mono "$runner" tests/bin/Debug/net48/SimpleScriptCreator.Tests.dll -parallel none -noappdomain >"$tmp/out" 2>&1 || status=$?
+    cat "$tmp/out"
     grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$tmp/out" |
         awk -F'[:,] *' '{ printf "%d passed, %d failed, %d skipped\n", $2 - $4 - $6 - $8, $4 + $6, $8 }'
     exit $status

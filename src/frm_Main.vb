@@ -36,6 +36,9 @@ Public Class frm_Main
     Private Declare Function SetCursorPos Lib "user32.dll" (ByVal X As Integer, ByVal Y As Integer) As Integer
     Private Declare Sub mouse_event Lib "user32.dll" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal dwData As Integer, ByVal dwExtraInfo As IntPtr)
     Private Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal vKey As Integer) As Short
+    Private Delegate Function EnumWindowsProc(ByVal hWnd As IntPtr, ByVal lParam As IntPtr) As Boolean
+    Private Declare Function EnumWindows Lib "user32.dll" (ByVal lpEnumFunc As EnumWindowsProc, ByVal lParam As IntPtr) As Integer
+    Private Declare Function GetWindowThreadProcessId Lib "user32.dll" (ByVal hWnd As IntPtr, ByRef lpdwProcessId As Integer) As Integer
 
     Private Const MOUSEEVENTF_LEFTDOWN As Integer = &H2
     Private Const MOUSEEVENTF_LEFTUP As Integer = &H4
@@ -45,6 +48,20 @@ Public Class frm_Main
         Dim titel As New StringBuilder(256)
         GetWindowText(GetForegroundWindow(), titel, titel.Capacity)
         Return titel.ToString
+    End Function
+
+    ''' <summary>
+    ''' A top-level window of the process, or IntPtr.Zero while it has none.
+    ''' </summary>
+    Private Shared Function Fenster_Von(prozess As Process) As IntPtr
+        Dim fenster As IntPtr = IntPtr.Zero
+        EnumWindows(Function(hWnd, lParam)
+                        Dim id As Integer
+                        GetWindowThreadProcessId(hWnd, id)
+                        If id = prozess.Id Then fenster = hWnd
+                        Return fenster = IntPtr.Zero
+                    End Function, IntPtr.Zero)
+        Return fenster
     End Function
 #End Region
 
@@ -189,11 +206,12 @@ Public Class frm_Main
                     Dim programm As Process = Process.Start(Wert("Path"))
                     If CBool(Wert("Foreground")) AndAlso programm IsNot Nothing Then
                         ' Its window appears a little after the start.
+                        Dim fenster As IntPtr = IntPtr.Zero
                         For i As Integer = 1 To 50
-                            programm.Refresh()
-                            If Not programm.MainWindowHandle = IntPtr.Zero OrElse stopp.WaitOne(100) Then Exit For
+                            fenster = Fenster_Von(programm)
+                            If Not fenster = IntPtr.Zero OrElse programm.HasExited OrElse stopp.WaitOne(100) Then Exit For
                         Next
-                        SetForegroundWindow(programm.MainWindowHandle)
+                        SetForegroundWindow(fenster)
                     End If
             End Select
         End Sub

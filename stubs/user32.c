@@ -6,6 +6,7 @@
 #include <X11/Xutil.h>
 #include <X11/keysym.h>
 #include <X11/extensions/XTest.h>
+#include <X11/extensions/XRes.h>
 #include <pthread.h>
 #include <poll.h>
 #include <stdint.h>
@@ -218,4 +219,45 @@ short GetAsyncKeyState(int vKey) {
     XQueryPointer(dpy, DefaultRootWindow(dpy), &root, &child, &rx, &ry, &wx, &wy, &mask);
     end();
     return (mask & masks[vKey]) ? (short)0x8000 : 0;
+}
+
+typedef int (*EnumWindowsProc)(void *hWnd, void *lParam);
+
+/* The viewable top-level windows, newest last; the callback is called without the lock, as it
+ * may call back into this library. */
+int EnumWindows(EnumWindowsProc lpEnumFunc, void *lParam) {
+    if (!begin()) return 0;
+    Window root, parent, *children = NULL;
+    unsigned int n = 0;
+    XQueryTree(dpy, DefaultRootWindow(dpy), &root, &parent, &children, &n);
+    Window *list = calloc(n ? n : 1, sizeof(Window));
+    unsigned int count = 0;
+    for (unsigned int i = 0; i < n; i++) {
+        XWindowAttributes a;
+        if (XGetWindowAttributes(dpy, children[i], &a) && a.map_state == IsViewable) list[count++] = children[i];
+    }
+    if (children) XFree(children);
+    end();
+    for (unsigned int i = 0; i < count; i++)
+        if (!lpEnumFunc((void *)(intptr_t)list[i], lParam)) break;
+    free(list);
+    return 1;
+}
+
+/* The process that made the window, as the X server knows its client (X-Resource extension). */
+unsigned int GetWindowThreadProcessId(void *hWnd, unsigned int *lpdwProcessId) {
+    if (lpdwProcessId) *lpdwProcessId = 0;
+    if (!hWnd || !begin()) return 0;
+    XResClientIdSpec spec = { (XID)(intptr_t)hWnd, XRES_CLIENT_ID_PID_MASK };
+    long count = 0;
+    XResClientIdValue *ids = NULL;
+    pid_t pid = -1;
+    if (XResQueryClientIds(dpy, 1, &spec, &count, &ids) == Success) {
+        for (long i = 0; i < count && pid == -1; i++) pid = XResGetClientPid(&ids[i]);
+        XResClientIdsDestroy(count, ids);
+    }
+    end();
+    if (pid == -1) return 0;
+    if (lpdwProcessId) *lpdwProcessId = (unsigned int)pid;
+    return (unsigned int)pid;
 }

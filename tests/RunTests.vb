@@ -102,25 +102,29 @@ Public Class RunTests
     End Sub
 
     <Fact>
-    Public Sub ClickStepWaitsForTheWindowThenClicksItsButton()
+    Public Sub RunBringsTheProgramToTheFrontWhereTheWaitFindsItAndTheClickHitsItsButton()
         UI.Ausführen(Sub()
                          Dim f As frm_Main = Haupt()
-                         Dim nachricht As Process = Process.Start("xmessage", "-geometry +600+50 -buttons ok:0 Klick")
+                         ' The pointer away from it, so only the focus can make the window the active one.
+                         Process.Start("xdotool", "mousemove 5 1000").WaitForExit()
                          Script_Neu(f, "Klick")
+                         Schritt_Hinzufügen(f, f.tp_run, Sub()
+                                                             f.tb_AppPath.Text = Ausführbar("exec xmessage -geometry +600+50 -buttons ok:0 Klick")
+                                                             f.chb_SetForeground.Checked = True
+                                                         End Sub)
                          Schritt_Hinzufügen(f, f.tp_waitwindowactive, Sub() f.tb_WWAWindow.Text = "xmessage")
                          Schritt_Hinzufügen(f, f.tp_click, Sub()
                                                                f.nud_Coordinate_X.Value = 612
                                                                f.nud_Coordinate_Y.Value = 88
                                                                f.nud_Clicks.Value = 1
                                                            End Sub)
-                         Threading.Thread.Sleep(500)
                          f.btn_RunScript.PerformClick()
-                         Dim gestartet As Date = Date.Now
-                         Warten(Function() Date.Now > gestartet.AddMilliseconds(500))
-                         Assert.False(nachricht.HasExited)
-                         Process.Start("xdotool", "search --name ^xmessage$ windowfocus").WaitForExit()
-                         Warten(Function() nachricht.HasExited)
                          Warten(Function() f.Schritte.All(Function(s) Statusfarbe(s) = Erledigt))
+                         Warten(Function()
+                                    Dim suche As Process = Process.Start("xdotool", "search --name ^xmessage$")
+                                    suche.WaitForExit()
+                                    Return suche.ExitCode = 1
+                                End Function)
                      End Sub)
     End Sub
 
