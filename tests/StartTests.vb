@@ -23,6 +23,11 @@ Public Class StartTests
                                       Sub(d)
                                           einstellungen = d
                                           einstellungen.cbb_Skins.SelectedIndex = If(einstellungen.cbb_Skins.SelectedIndex = 1, 2, 1)
+                                          ' As a user picks them: each combo has the focus while its choice changes.
+                                          einstellungen.cbb_StopKey.Focus()
+                                          einstellungen.cbb_StopKey.SelectedItem = Keys.F11
+                                          einstellungen.cbb_StopKeyModifier.Focus()
+                                          einstellungen.cbb_StopKeyModifier.SelectedValue = CInt(frm_Main.KeyModifier.Shift)
                                           d.DialogResult = DialogResult.Cancel
                                       End Sub)
                          Dim skin = einstellungen.Skins(Simple_Script_Creator.My.Settings.SelectedSkinIndex)
@@ -32,6 +37,9 @@ Public Class StartTests
                          Assert.Equal(skin.Hauptfarbe.ToArgb, f.gb_Steps.BackColor.ToArgb)
                          Assert.Equal(skin.Hauptfarbe.ToArgb, einstellungen.TabPage1.BackColor.ToArgb)
                          Assert.Equal(skin.Textfarbe.ToArgb, einstellungen.gb_gen_Skin.ForeColor.ToArgb)
+                         Assert.Equal(skin.Hauptfarbe, Simple_Script_Creator.My.Settings.Hauptfarbe)
+                         Assert.Equal(Keys.F11, Simple_Script_Creator.My.Settings.StopKey)
+                         Assert.Equal(4, Simple_Script_Creator.My.Settings.StopKeyModifier)
                      End Sub)
     End Sub
 

@@ -198,7 +198,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("None")>  _
         Public Property StartKey() As Global.System.Windows.Forms.Keys
             Get
                 Return CType(Me("StartKey"),Global.System.Windows.Forms.Keys)
@@ -222,7 +222,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("None")>  _
         Public Property StopKey() As Global.System.Windows.Forms.Keys
             Get
                 Return CType(Me("StopKey"),Global.System.Windows.Forms.Keys)
