@@ -23,7 +23,8 @@ Public Class StartTests
                                       Sub(d)
                                           einstellungen = d
                                           einstellungen.cbb_Skins.SelectedIndex = If(einstellungen.cbb_Skins.SelectedIndex = 1, 2, 1)
-                                          ' As a user picks them: each combo has the focus while its choice changes.
+                                          ' As a user picks them: the window active, each combo focused while its choice changes.
+                                          einstellungen.Activate()
                                           einstellungen.cbb_StopKey.Focus()
                                           einstellungen.cbb_StopKey.SelectedItem = Keys.F11
                                           einstellungen.cbb_StopKeyModifier.Focus()
