@@ -23,12 +23,10 @@ Public Class StartTests
                                       Sub(d)
                                           einstellungen = d
                                           einstellungen.cbb_Skins.SelectedIndex = If(einstellungen.cbb_Skins.SelectedIndex = 1, 2, 1)
-                                          ' As a user picks them: the window active, each combo focused while its choice changes.
-                                          einstellungen.Activate()
-                                          einstellungen.cbb_StopKey.Focus()
                                           einstellungen.cbb_StopKey.SelectedItem = Keys.F11
-                                          einstellungen.cbb_StopKeyModifier.Focus()
                                           einstellungen.cbb_StopKeyModifier.SelectedValue = CInt(frm_Main.KeyModifier.Shift)
+                                          ' The choice reaches the setting when the combo is left, as after a user's pick.
+                                          einstellungen.ValidateChildren()
                                           d.DialogResult = DialogResult.Cancel
                                       End Sub)
                          Dim skin = einstellungen.Skins(Simple_Script_Creator.My.Settings.SelectedSkinIndex)
