@@ -17,7 +17,7 @@ Public Class RunTests
     End Function
 
     <Fact>
-    Public Sub RunMarksEveryStepDoneFillsProgressAndShutsDown()
+    Public Sub RunMarksEveryStepDoneFillsProgressMailsAndShutsDown()
         UI.Ausführen(Sub()
                          Dim f As frm_Main = Haupt()
                          Script_Neu(f, "Lauf")
@@ -25,12 +25,23 @@ Public Class RunTests
                          Schritt_Hinzufügen(f, f.tp_note, Sub() f.tb_Note.Text = "fertig")
                          f.rbtn_DontLoop.Checked = True
                          f.chb_ShutdownOnFinish.Checked = True
+                         f.chb_MailOnFinish.Checked = True
+                         Dim betreff As String = "Fertig " & Guid.NewGuid.ToString
+                         With Simple_Script_Creator.My.MyProject.Forms.frm_Settings
+                             .tb_User.Text = "ich@example.com"
+                             .tb_Password.Text = "passwort"
+                             .tb_SMTP.Text = "127.0.0.1"
+                             .tb_Port.Text = "2525"
+                             .chb_SSL.Checked = False
+                             .tb_Subject.Text = betreff
+                         End With
                          Dim vorher As Integer = Stubprotokoll().Length
                          f.btn_RunScript.PerformClick()
                          Warten(Function() f.Schritte.All(Function(s) Statusfarbe(s) = Erledigt))
                          Assert.Equal(2, f.prgrb_Steps.Value)
                          Assert.Equal(f.prgrb_Steps.Maximum, f.prgrb_Steps.Value)
                          Warten(Function() Stubprotokoll().Substring(vorher).Contains("shutdown stand-in"))
+                         Warten(Function() File.ReadAllText(Environment.GetEnvironmentVariable("SMTP_LOG")).Contains(betreff))
                      End Sub)
     End Sub
 
