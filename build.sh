@@ -18,10 +18,14 @@ install() {
 
 display() {
     if [ -z "${DISPLAY:-}" ]; then
-        Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+        # Xvfb picks a free display and writes its number once it accepts clients.
+        local number
+        number=$(mktemp)
+        Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$number" >/dev/null 2>&1 &
         xvfb=$!
-        export DISPLAY=:77
-        sleep 1
+        for _ in $(seq 100); do [ -s "$number" ] && break; sleep 0.1; done
+        export DISPLAY=":$(cat "$number")"
+        echo "Xvfb runs on display $DISPLAY" >&2
     fi
 }
 

@@ -27,14 +27,7 @@ Public Class RunTests
                          f.chb_ShutdownOnFinish.Checked = True
                          f.chb_MailOnFinish.Checked = True
                          Dim betreff As String = "Fertig " & Guid.NewGuid.ToString
-                         With Simple_Script_Creator.My.MyProject.Forms.frm_Settings
-                             .tb_User.Text = "ich@example.com"
-                             .tb_Password.Text = "passwort"
-                             .tb_SMTP.Text = "127.0.0.1"
-                             .tb_Port.Text = "2525"
-                             .chb_SSL.Checked = False
-                             .tb_Subject.Text = betreff
-                         End With
+                         Mail_Ausfüllen(Simple_Script_Creator.My.MyProject.Forms.frm_Settings, betreff)
                          Dim vorher As Integer = Stubprotokoll().Length
                          f.btn_RunScript.PerformClick()
                          Warten(Function() f.Schritte.All(Function(s) Statusfarbe(s) = Erledigt))

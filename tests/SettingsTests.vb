@@ -15,16 +15,6 @@ Public Class SettingsTests
         Return s
     End Function
 
-    Private Shared Sub Ausfüllen(s As frm_Settings, betreff As String)
-        s.tb_User.Text = "ich@example.com"
-        s.tb_Password.Text = "passwort"
-        s.tb_Subject.Text = betreff
-        s.tb_Body.Text = "Hallo"
-        s.tb_SMTP.Text = "127.0.0.1"
-        s.tb_Port.Text = "2525"
-        s.chb_SSL.Checked = False
-    End Sub
-
     <Fact>
     Public Sub GermanTextsComeFromTheGermanResources()
         UI.Ausführen(Sub()
@@ -66,7 +56,7 @@ Public Class SettingsTests
         UI.Ausführen(Sub()
                          Dim s As frm_Settings = Einstellungen()
                          Dim betreff As String = "Test " & Guid.NewGuid.ToString
-                         Ausfüllen(s, betreff)
+                         Mail_Ausfüllen(s, betreff)
                          Assert.False(s.btn_SaveConfig.Enabled)
                          s.btn_TestConfig.PerformClick()
                          Assert.True(s.btn_SaveConfig.Enabled)
@@ -98,7 +88,7 @@ Public Class SettingsTests
                              {Sub() s.tb_Port.Text = "", "port"},
                              {Sub() s.tb_SMTP.Text = "127.0.0.1:1", "Mail error"}}
                          For Each fall In fälle
-                             Ausfüllen(s, "Fehler")
+                             Mail_Ausfüllen(s, "Fehler")
                              fall.Key.Invoke()
                              Mit_Dialogen(Sub() s.btn_TestConfig.PerformClick(), Antwort(DialogResult.OK))
                              Assert.Contains(fall.Value, Gesehen.Last)
@@ -111,7 +101,7 @@ Public Class SettingsTests
     Public Sub PresetFillsAndDeleteEmptiesTheMailSettings()
         UI.Ausführen(Sub()
                          Dim s As frm_Settings = Einstellungen()
-                         Ausfüllen(s, "Vorlage")
+                         Mail_Ausfüllen(s, "Vorlage")
                          s.cbb_PreConfigs.SelectedIndex = 2
                          s.btn_LoadPreConfig.PerformClick()
                          Assert.Equal("smtp.gmail.com", s.tb_SMTP.Text)

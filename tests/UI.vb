@@ -69,6 +69,17 @@ Public Module UI
         f.btn_AddStep.PerformClick()
     End Sub
 
+    ''' <summary>Mail settings for the local SMTP server that build.sh starts.</summary>
+    Public Sub Mail_Ausfüllen(s As frm_Settings, betreff As String)
+        s.tb_User.Text = "ich@example.com"
+        s.tb_Password.Text = "passwort"
+        s.tb_Subject.Text = betreff
+        s.tb_Body.Text = "Hallo"
+        s.tb_SMTP.Text = "127.0.0.1"
+        s.tb_Port.Text = "2525"
+        s.chb_SSL.Checked = False
+    End Sub
+
     ''' <summary>The colour of a step's status image.</summary>
     Public Function Statusfarbe(s As frm_Main.Schritt) As Integer
         Return CType(s.Status, Bitmap).GetPixel(0, 0).ToArgb
