@@ -18,6 +18,11 @@ Public Class frm_Main
         Bindungen_Lesen(frm_Settings, e.PropertyName)
     End Sub
 
+    Private Sub frm_Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' The save at exit touches every setting; the closed windows need not follow it.
+        RemoveHandler My.Settings.PropertyChanged, AddressOf Einstellung_Geändert
+    End Sub
+
     Private Sub Bindungen_Lesen(ctrl As Control, name As String)
         For Each b As Binding In ctrl.DataBindings
             If b.BindingMemberInfo.BindingField = name Then b.ReadValue()
