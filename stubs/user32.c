@@ -179,11 +179,53 @@ int GetWindowText(void *hWnd, char *lpString, int nMaxCount) {
     return len;
 }
 
+/* A list property (atoms or windows) of the root window, as a window manager following EWMH sets
+ * it; NULL where there is none. The caller frees it with XFree. */
+static unsigned long *root_list(const char *name, unsigned long *n) {
+    Atom type;
+    int format;
+    unsigned long after;
+    unsigned char *data = NULL;
+    *n = 0;
+    if (XGetWindowProperty(dpy, DefaultRootWindow(dpy), XInternAtom(dpy, name, False), 0, 65536, False,
+                           AnyPropertyType, &type, &format, n, &after, &data) != Success || format != 32) {
+        if (data) XFree(data);
+        *n = 0;
+        return NULL;
+    }
+    return (unsigned long *)data;
+}
+
+/* Whether a running window manager offers this EWMH property or message; it removes the list when
+ * it exits, while other properties of its may stay behind. */
+static int wm_supports(const char *name) {
+    Atom atom = XInternAtom(dpy, name, False);
+    unsigned long n, i = 0, *supported = root_list("_NET_SUPPORTED", &n);
+    while (i < n && supported[i] != atom) i++;
+    if (supported) XFree(supported);
+    return i < n;
+}
+
+/* A window manager activates its windows when asked to (EWMH _NET_ACTIVE_WINDOW); raising and
+ * focusing by hand is for when none runs. */
 int SetForegroundWindow(void *hWnd) {
     if (!hWnd || !begin()) return 0;
     grab_failed = 0;
-    XRaiseWindow(dpy, (Window)(intptr_t)hWnd);
-    XSetInputFocus(dpy, (Window)(intptr_t)hWnd, RevertToPointerRoot, CurrentTime);
+    if (wm_supports("_NET_ACTIVE_WINDOW")) {
+        XEvent msg;
+        memset(&msg, 0, sizeof msg);
+        msg.xclient.type = ClientMessage;
+        msg.xclient.window = (Window)(intptr_t)hWnd;
+        msg.xclient.message_type = XInternAtom(dpy, "_NET_ACTIVE_WINDOW", False);
+        msg.xclient.format = 32;
+        /* As a request of the user's (source 2): the step is in their own script. */
+        msg.xclient.data.l[0] = 2;
+        msg.xclient.data.l[1] = CurrentTime;
+        XSendEvent(dpy, DefaultRootWindow(dpy), False, SubstructureRedirectMask | SubstructureNotifyMask, &msg);
+    } else {
+        XRaiseWindow(dpy, (Window)(intptr_t)hWnd);
+        XSetInputFocus(dpy, (Window)(intptr_t)hWnd, RevertToPointerRoot, CurrentTime);
+    }
     XSync(dpy, False);
     end();
     return !grab_failed;
@@ -223,19 +265,23 @@ short GetAsyncKeyState(int vKey) {
 
 typedef int (*EnumWindowsProc)(void *hWnd, void *lParam);
 
-/* The viewable top-level windows, newest last; the callback is called without the lock, as it
- * may call back into this library. */
+/* The top-level windows, newest last: the window manager's client list where one runs (the root's
+ * children are then its frames), else the root's viewable children. The callback is called
+ * without the lock, as it may call back into this library. */
 int EnumWindows(EnumWindowsProc lpEnumFunc, void *lParam) {
     if (!begin()) return 0;
+    unsigned long clients_n = 0, *clients = wm_supports("_NET_CLIENT_LIST") ? root_list("_NET_CLIENT_LIST", &clients_n) : NULL;
     Window root, parent, *children = NULL;
     unsigned int n = 0;
-    XQueryTree(dpy, DefaultRootWindow(dpy), &root, &parent, &children, &n);
-    Window *list = calloc(n ? n : 1, sizeof(Window));
+    if (!clients) XQueryTree(dpy, DefaultRootWindow(dpy), &root, &parent, &children, &n);
+    Window *list = calloc(n + clients_n + 1, sizeof(Window));
     unsigned int count = 0;
+    for (unsigned long i = 0; i < clients_n; i++) list[count++] = clients[i];
     for (unsigned int i = 0; i < n; i++) {
         XWindowAttributes a;
         if (XGetWindowAttributes(dpy, children[i], &a) && a.map_state == IsViewable) list[count++] = children[i];
     }
+    if (clients) XFree(clients);
     if (children) XFree(children);
     end();
     for (unsigned int i = 0; i < count; i++)
