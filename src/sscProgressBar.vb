@@ -19,9 +19,9 @@ Public Class sscProgressBar
         ' This holds the height, so the bar and highlight gradients run vertically across it.
         Dim BreiteAbzügl As Integer = Me.ClientRectangle.Height
         Dim Differenz As Integer = Me.Maximum - Me.Minimum
-        ' Uses floating division, then rounds: width 200, range 0..100 and value 40 give 200 / 100
-        ' * 40 = 80 pixels.
-        Dim ValueInPixel As Integer = Breite / Differenz * Me.Value
+        ' Uses floating division, then rounds: width 200, range 50..150 and value 90 give 200 / 100
+        ' * 40 = 80 pixels. An empty range draws no bar.
+        Dim ValueInPixel As Integer = If(Differenz = 0, 0, Breite / Differenz * (Me.Value - Me.Minimum))
 
         Dim Bar As LinearGradientBrush
         Dim Highlight As LinearGradientBrush
@@ -45,11 +45,17 @@ Public Class sscProgressBar
         ' The highlight covers the top third, so a height of 30 gives 10 pixels.
         e.Graphics.FillRectangle(Highlight, 0, 0, ValueInPixel, BreiteAbzügl \ 3)
 
-        ' A value of 40 with a maximum of 100 shows "40%".
-        Dim TextValue As String = CInt(Me.Value / Me.Maximum * 100).ToString & "%"
-        Dim TextValueSize As Drawing.SizeF = e.Graphics.MeasureString(TextValue, New Font(Font.FontFamily.GenericSerif.Name, 11.75))
+        ' A value of 90 in the range 50..150 shows "40%".
+        Dim TextValue As String = If(Differenz = 0, 0, CInt((Me.Value - Me.Minimum) / Differenz * 100)).ToString & "%"
+        Dim TextFont As New Font(Font.FontFamily.GenericSerif.Name, 11.75)
+        Dim TextValueSize As Drawing.SizeF = e.Graphics.MeasureString(TextValue, TextFont)
 
-        e.Graphics.DrawString(TextValue, New Font(Font.FontFamily.GenericSerif.Name, 11.75), Brushes.Black, New PointF(Me.Width / 2 - TextValueSize.Width / 2, Me.Height / 2 - TextValueSize.Height / 2))
+        e.Graphics.DrawString(TextValue, TextFont, Brushes.Black, New PointF(Me.Width / 2 - TextValueSize.Width / 2, Me.Height / 2 - TextValueSize.Height / 2))
+
+        TextFont.Dispose()
+        Background.Dispose()
+        Bar.Dispose()
+        Highlight.Dispose()
     End Sub
 
 End Class

@@ -153,4 +153,21 @@ Public Class RunTests
                          f.UnregisterHotkeys()
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ProgressBarCountsFromItsMinimumAndDrawsAnEmptyRangeAsZero()
+        UI.Ausführen(Sub()
+                         Dim gleich = Function(a As Bitmap, b As Bitmap) Enumerable.Range(0, 200 * 30).All(Function(i) a.GetPixel(i Mod 200, i \ 200) = b.GetPixel(i Mod 200, i \ 200))
+                         Assert.True(gleich(Fortschritt(50, 150, 100), Fortschritt(0, 100, 50)))
+                         Assert.True(gleich(Fortschritt(50, 50, 50), Fortschritt(0, 100, 0)))
+                     End Sub)
+    End Sub
+
+    Private Shared Function Fortschritt(minimum As Integer, maximum As Integer, wert As Integer) As Bitmap
+        Using p As New sscProgressBar With {.Width = 200, .Height = 30, .Minimum = minimum, .Maximum = maximum, .Value = wert}
+            Dim b As New Bitmap(200, 30)
+            p.DrawToBitmap(b, New Rectangle(0, 0, 200, 30))
+            Return b
+        End Using
+    End Function
 End Class
