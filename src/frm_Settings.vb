@@ -371,7 +371,7 @@ Public Class frm_Settings
         End Try
     End Sub
 
-    Private Sub InformationChanged(sender As Object, e As EventArgs) Handles tb_User.TextChanged, tb_Password.TextChanged, tb_SMTP.TextChanged, tb_Port.TextChanged, tb_Subject.TextChanged, tb_Body.TextChanged
+    Private Sub InformationChanged(sender As Object, e As EventArgs) Handles tb_User.TextChanged, tb_Password.TextChanged, tb_SMTP.TextChanged, tb_Port.TextChanged, tb_Subject.TextChanged, tb_Body.TextChanged, chb_SSL.CheckedChanged
         btn_SaveConfig.Enabled = False
     End Sub
 
