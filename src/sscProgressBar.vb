@@ -16,8 +16,6 @@ Public Class sscProgressBar
 
         Dim Höhe As Integer = Me.ClientRectangle.Height
         Dim Breite As Integer = Me.ClientRectangle.Width
-        ' This holds the height, so the bar and highlight gradients run vertically across it.
-        Dim BreiteAbzügl As Integer = Me.ClientRectangle.Height
         Dim Differenz As Integer = Me.Maximum - Me.Minimum
         ' Uses floating division, then rounds: width 200, range 50..150 and value 90 give 200 / 100
         ' * 40 = 80 pixels. An empty range draws no bar.
@@ -37,13 +35,13 @@ Public Class sscProgressBar
         Dim HighlightDarker As Color = Color.FromArgb(40, 255, 255, 255)
 
         Background = New LinearGradientBrush(New Point(0, 0), New Point(0, Höhe), Darker, Dark)
-        Bar = New LinearGradientBrush(New Point(0, 0), New Point(0, BreiteAbzügl), Light, Lighter)
-        Highlight = New LinearGradientBrush(New Point(0, 0), New Point(0, BreiteAbzügl), HighlightLight, HighlightDarker)
+        Bar = New LinearGradientBrush(New Point(0, 0), New Point(0, Höhe), Light, Lighter)
+        Highlight = New LinearGradientBrush(New Point(0, 0), New Point(0, Höhe), HighlightLight, HighlightDarker)
 
         e.Graphics.FillRectangle(Background, 0, 0, Breite, Höhe)
-        e.Graphics.FillRectangle(Bar, 0, 0, ValueInPixel, BreiteAbzügl)
+        e.Graphics.FillRectangle(Bar, 0, 0, ValueInPixel, Höhe)
         ' The highlight covers the top third, so a height of 30 gives 10 pixels.
-        e.Graphics.FillRectangle(Highlight, 0, 0, ValueInPixel, BreiteAbzügl \ 3)
+        e.Graphics.FillRectangle(Highlight, 0, 0, ValueInPixel, Höhe \ 3)
 
         ' A value of 90 in the range 50..150 shows "40%".
         Dim TextValue As String = If(Differenz = 0, 0, CInt((Me.Value - Me.Minimum) / Differenz * 100)).ToString & "%"
