@@ -45,7 +45,7 @@ Public Class sscProgressBar
 
         ' A value of 90 in the range 50..150 shows "40%".
         Dim TextValue As String = If(Differenz = 0, 0, CInt((Me.Value - Me.Minimum) / Differenz * 100)).ToString & "%"
-        Dim TextFont As New Font(Font.FontFamily.GenericSerif.Name, 11.75)
+        Dim TextFont As New Font(FontFamily.GenericSerif.Name, 11.75)
         Dim TextValueSize As Drawing.SizeF = e.Graphics.MeasureString(TextValue, TextFont)
 
         e.Graphics.DrawString(TextValue, TextFont, Brushes.Black, New PointF(Me.Width / 2 - TextValueSize.Width / 2, Me.Height / 2 - TextValueSize.Height / 2))
