@@ -366,8 +366,7 @@ Public Class frm_Settings
             btn_SaveConfig.Enabled = False
             MsgBox(ex.Message, vbCritical + vbOKOnly, My.Resources.TitMailMailError)
         Finally
-            Dim disposable = TryCast(mail, IDisposable)
-            If Not disposable Is Nothing Then disposable.Dispose()
+            If mail IsNot Nothing Then mail.Dispose()
         End Try
     End Sub
 
@@ -390,8 +389,7 @@ Public Class frm_Settings
         Catch ex As Exception
             Log_WriteLine("Email notification failed", ex.Message)
         Finally
-            Dim disposable = TryCast(mail, IDisposable)
-            If Not disposable Is Nothing Then disposable.Dispose()
+            If mail IsNot Nothing Then mail.Dispose()
         End Try
     End Sub
 #End Region
