@@ -52,7 +52,7 @@ Partial Class frm_Main
         Me.prgrb_Steps = New Simple_Script_Creator.sscProgressBar
         Me.dgv_Steps = New System.Windows.Forms.DataGridView
         Me.cDescription = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.cParamete = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.cParameter = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.cStatus = New System.Windows.Forms.DataGridViewImageColumn
         Me.cms_dgvSteps = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.tsmi_Step_Preview = New System.Windows.Forms.ToolStripMenuItem
@@ -378,7 +378,7 @@ Partial Class frm_Main
         Me.dgv_Steps.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.dgv_Steps.BackgroundColor = My.MySettings.Default.Unterfarbe
         Me.dgv_Steps.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv_Steps.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cDescription, Me.cParamete, Me.cStatus})
+        Me.dgv_Steps.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cDescription, Me.cParameter, Me.cStatus})
         Me.dgv_Steps.ContextMenuStrip = Me.cms_dgvSteps
         Me.dgv_Steps.DataBindings.Add(New System.Windows.Forms.Binding("BackgroundColor", My.MySettings.Default, "Unterfarbe", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.dgv_Steps.MultiSelect = False
@@ -396,12 +396,12 @@ Partial Class frm_Main
         Me.cDescription.Name = "cDescription"
         Me.cDescription.ReadOnly = True
         '
-        'cParamete
+        'cParameter
         '
-        Me.cParamete.DataPropertyName = "Parameter"
-        resources.ApplyResources(Me.cParamete, "cParamete")
-        Me.cParamete.Name = "cParamete"
-        Me.cParamete.ReadOnly = True
+        Me.cParameter.DataPropertyName = "Parameter"
+        resources.ApplyResources(Me.cParameter, "cParameter")
+        Me.cParameter.Name = "cParameter"
+        Me.cParameter.ReadOnly = True
         '
         'cStatus
         '
@@ -930,7 +930,7 @@ Partial Class frm_Main
     Friend WithEvents prgrb_Steps As Simple_Script_Creator.sscProgressBar
     Friend WithEvents dgv_Steps As System.Windows.Forms.DataGridView
     Friend WithEvents cDescription As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents cParamete As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cParameter As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cStatus As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents cms_dgvSteps As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents tsmi_Step_Preview As System.Windows.Forms.ToolStripMenuItem
