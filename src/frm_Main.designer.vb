@@ -42,9 +42,9 @@ Partial Class frm_Main
         Me.rbtn_Loop = New System.Windows.Forms.RadioButton
         Me.rbtn_LoopXTimes = New System.Windows.Forms.RadioButton
         Me.rbtn_DontLoop = New System.Windows.Forms.RadioButton
-        Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown
+        Me.nud_LoopXTimes = New System.Windows.Forms.NumericUpDown
         Me.ts_Menu = New System.Windows.Forms.ToolStrip
-        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton
+        Me.btn_Settings = New System.Windows.Forms.ToolStripButton
         Me.btn_Remote = New System.Windows.Forms.ToolStripButton
         Me.btn_YouTube2 = New System.Windows.Forms.ToolStripButton
         Me.btn_Spenden = New System.Windows.Forms.ToolStripButton
@@ -110,7 +110,7 @@ Partial Class frm_Main
         Me.ofd = New System.Windows.Forms.OpenFileDialog
         Me.gb_Scripts.SuspendLayout()
         Me.cms_cbbScripts.SuspendLayout()
-        CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nud_LoopXTimes, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ts_Menu.SuspendLayout()
         Me.gb_Steps.SuspendLayout()
         CType(Me.dgv_Steps, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -153,7 +153,7 @@ Partial Class frm_Main
         Me.gb_Scripts.Controls.Add(Me.rbtn_Loop)
         Me.gb_Scripts.Controls.Add(Me.rbtn_LoopXTimes)
         Me.gb_Scripts.Controls.Add(Me.rbtn_DontLoop)
-        Me.gb_Scripts.Controls.Add(Me.NumericUpDown1)
+        Me.gb_Scripts.Controls.Add(Me.nud_LoopXTimes)
         Me.gb_Scripts.DataBindings.Add(New System.Windows.Forms.Binding("ForeColor", My.MySettings.Default, "Textfarbe", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.gb_Scripts.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "Hauptfarbe", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.gb_Scripts.ForeColor = My.MySettings.Default.Textfarbe
@@ -296,13 +296,13 @@ Partial Class frm_Main
         Me.tt.SetToolTip(Me.rbtn_DontLoop, resources.GetString("rbtn_DontLoop.ToolTip"))
         Me.rbtn_DontLoop.UseVisualStyleBackColor = True
         '
-        'NumericUpDown1
+        'nud_LoopXTimes
         '
-        resources.ApplyResources(Me.NumericUpDown1, "NumericUpDown1")
-        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.NumericUpDown1.Name = "NumericUpDown1"
-        Me.tt.SetToolTip(Me.NumericUpDown1, resources.GetString("NumericUpDown1.ToolTip"))
-        Me.NumericUpDown1.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        resources.ApplyResources(Me.nud_LoopXTimes, "nud_LoopXTimes")
+        Me.nud_LoopXTimes.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.nud_LoopXTimes.Name = "nud_LoopXTimes"
+        Me.tt.SetToolTip(Me.nud_LoopXTimes, resources.GetString("nud_LoopXTimes.ToolTip"))
+        Me.nud_LoopXTimes.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'ts_Menu
         '
@@ -310,17 +310,17 @@ Partial Class frm_Main
         Me.ts_Menu.BackColor = My.MySettings.Default.Hauptfarbe
         Me.ts_Menu.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "Hauptfarbe", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ts_Menu.ImageScalingSize = New System.Drawing.Size(28, 28)
-        Me.ts_Menu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.btn_Remote, Me.btn_YouTube2, Me.btn_Spenden})
+        Me.ts_Menu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btn_Settings, Me.btn_Remote, Me.btn_YouTube2, Me.btn_Spenden})
         Me.ts_Menu.Name = "ts_Menu"
         Me.tt.SetToolTip(Me.ts_Menu, resources.GetString("ts_Menu.ToolTip"))
         '
-        'ToolStripButton1
+        'btn_Settings
         '
-        resources.ApplyResources(Me.ToolStripButton1, "ToolStripButton1")
-        Me.ToolStripButton1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton1.Image = My.Resources.Resources.settings
-        Me.ToolStripButton1.Name = "ToolStripButton1"
+        resources.ApplyResources(Me.btn_Settings, "btn_Settings")
+        Me.btn_Settings.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.btn_Settings.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btn_Settings.Image = My.Resources.Resources.settings
+        Me.btn_Settings.Name = "btn_Settings"
         '
         'btn_Remote
         '
@@ -864,7 +864,7 @@ Partial Class frm_Main
         Me.gb_Scripts.ResumeLayout(False)
         Me.gb_Scripts.PerformLayout()
         Me.cms_cbbScripts.ResumeLayout(False)
-        CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nud_LoopXTimes, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ts_Menu.ResumeLayout(False)
         Me.ts_Menu.PerformLayout()
         Me.gb_Steps.ResumeLayout(False)
@@ -920,9 +920,9 @@ Partial Class frm_Main
     Friend WithEvents rbtn_Loop As System.Windows.Forms.RadioButton
     Friend WithEvents rbtn_LoopXTimes As System.Windows.Forms.RadioButton
     Friend WithEvents rbtn_DontLoop As System.Windows.Forms.RadioButton
-    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nud_LoopXTimes As System.Windows.Forms.NumericUpDown
     Friend WithEvents ts_Menu As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Settings As System.Windows.Forms.ToolStripButton
     Friend WithEvents btn_Remote As System.Windows.Forms.ToolStripButton
     Friend WithEvents btn_YouTube2 As System.Windows.Forms.ToolStripButton
     Friend WithEvents btn_Spenden As System.Windows.Forms.ToolStripButton

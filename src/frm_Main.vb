@@ -377,7 +377,7 @@ Public Class frm_Main
     Private Sub Script_Starten()
         Dim durchläufe As Integer = -1
         If rbtn_DontLoop.Checked Then durchläufe = 1
-        If rbtn_LoopXTimes.Checked Then durchläufe = NumericUpDown1.Value
+        If rbtn_LoopXTimes.Checked Then durchläufe = nud_LoopXTimes.Value
         Ausführen(Schritte.ToList, durchläufe, False)
     End Sub
 
@@ -601,7 +601,7 @@ Public Class frm_Main
     End Sub
 #End Region
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+    Private Sub btn_Settings_Click(sender As Object, e As EventArgs) Handles btn_Settings.Click
         frm_Settings.ShowDialog()
     End Sub
 

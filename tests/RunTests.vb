@@ -47,7 +47,7 @@ Public Class RunTests
                          Schritt_Hinzufügen(f, f.tp_run, Sub() f.tb_AppPath.Text = Ausführbar("echo x >> " & zähler))
                          Schritt_Hinzufügen(f, f.tp_sleep, Sub() f.nud_Sleeptime.Value = 200)
                          f.rbtn_LoopXTimes.Checked = True
-                         f.NumericUpDown1.Value = 3
+                         f.nud_LoopXTimes.Value = 3
                          f.tsmi_ScriptAusführen.PerformClick()
                          Warten(Function() File.ReadAllLines(zähler).Length = 3)
                          Dim ende As Date = Date.Now.AddSeconds(1)

@@ -19,7 +19,7 @@ Public Class StartTests
         UI.Ausführen(Sub()
                          Dim f As frm_Main = Haupt()
                          Dim einstellungen As frm_Settings = Nothing
-                         Mit_Dialogen(Sub() f.ToolStripButton1.PerformClick(),
+                         Mit_Dialogen(Sub() f.btn_Settings.PerformClick(),
                                       Sub(d)
                                           einstellungen = d
                                           einstellungen.cbb_Skins.SelectedIndex = If(einstellungen.cbb_Skins.SelectedIndex = 1, 2, 1)
